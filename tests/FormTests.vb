@@ -1,5 +1,3 @@
-Imports System.Xml
-
 Public Class IterateThroughXMLDOMTests
     <Fact>
     Sub LoadShowsTheDocumentAsATree_AndCancelOrAFileThatFailsLeavesItShown()
@@ -15,7 +13,8 @@ Public Class IterateThroughXMLDOMTests
             Assert.Equal("Dune", book.Nodes(2).Nodes.Cast(Of TreeNode)().Single().Text)
 
             Click(form, "Button1")
-            Assert.Throws(Of XmlException)(Sub() Click(form, "Button1", NewFile("bad.xml", "<a><b></a>")))
+            Dim bad = NewFile("bad.xml", "<a><b></a>")
+            Assert.Equal({"Open", "Loading Error: There was an error in loading the XML file " & bad & "!!!"}, Click(form, "Button1", bad))
             Assert.Equal("book", tree.Nodes.Cast(Of TreeNode)().Single().Nodes(0).Text)
         End Using
     End Sub
@@ -39,7 +38,7 @@ Public Class XslTransformDemoTests
         "<xsl:template match=""/"">Title: <xsl:value-of select=""//title""/></xsl:template></xsl:stylesheet>"
 
     <Fact>
-    Sub BeginWritesTheTransformedFile()
+    Sub BeginWritesTheTransformedFile_OrShowsAnErrorForABadFile()
         Using form As New XslTransformDemo_VB.Form1()
             form.Show()
             Dim output = NewFile("out.txt")
@@ -47,6 +46,9 @@ Public Class XslTransformDemoTests
             Assert.Equal(": The transformation has been applied.", seen.Last())
             Assert.Equal(7, seen.Count)
             Assert.Equal("Title: Dune", File.ReadAllText(output))
+
+            seen = Click(form, "Button1", NewFile("bad.xml", "<a><b></a>"), NewFile("t.xsl", Stylesheet), NewFile("out.txt"))
+            Assert.Equal("Transformation Error: There was an error in applying the transformation!!!", seen.Last())
         End Using
     End Sub
 

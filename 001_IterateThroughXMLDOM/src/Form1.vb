@@ -22,7 +22,13 @@ Partial Public Class Form1
             ' With no resolver, DTDs and external entities referenced by the file are not fetched
             ' while loading.
             objDOM.XmlResolver = Nothing
-            objDOM.Load(openXMLFile.FileName)
+            Try
+                objDOM.Load(openXMLFile.FileName)
+            Catch exp As Exception
+                MessageBox.Show("There was an error in loading the XML file " & openXMLFile.FileName & "!!!", _
+                                "Loading Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
+            End Try
             ' Cleared only after Load succeeds, so a file that fails to parse leaves the previous
             ' tree shown.
             tvDOM.Nodes.Clear()

@@ -37,11 +37,16 @@ Public Class Form1
                     Dim xsltDoc As New XslTransform()
                     ' The stylesheet is loaded before the input file is read, and the result is
                     ' written straight to outFile.
-                    xsltDoc.Load(xsltFile)
+                    Try
+                        xsltDoc.Load(xsltFile)
 
-                    'Use the Transform method to save the file.
-                    xsltDoc.Transform(inFile, outFile)
-                    MessageBox.Show("The transformation has been applied.")
+                        'Use the Transform method to save the file.
+                        xsltDoc.Transform(inFile, outFile)
+                        MessageBox.Show("The transformation has been applied.")
+                    Catch exp As Exception
+                        MessageBox.Show("There was an error in applying the transformation!!!", _
+                                        "Transformation Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    End Try
                 End If
             End If
         End If
